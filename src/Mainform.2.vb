@@ -1,0 +1,22 @@
+Partial Public Class Mainform
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+    ''' <summary>
+    ''' VB array bounds are upper bounds, so each array holds 97 slots, indexed 0 through 96. Both
+    ''' are declared As Object, so member access on their items is late bound and type errors show
+    ''' only at run time. Class-level Dim makes them Private to this form.
+    ''' </summary>
+    Dim picframes(96) As Object, picpath(96) As Object
+
+    ''' <summary>
+    ''' Every frame field below is Nothing until a control is assigned to it, so code that touches
+    ''' the frames must run after InitializeComponent.
+    ''' </summary>
+    Public Sub New()
+
+        ' This call is required by the designer.
+        InitializeComponent()
+
+    End Sub
+
+End Class

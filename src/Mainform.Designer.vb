@@ -1,0 +1,55 @@
+Partial Class Mainform
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+    Friend WithEvents frame_67 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_10 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_56 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_29 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_63 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_17 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_55 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_45 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_66 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_5 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_51 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_33 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_62 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_21 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_54 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_40 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_61 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_9 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_50 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_44 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_49 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_16 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_28 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_20 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_43 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_4 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_32 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_19 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_39 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_8 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_31 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_15 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_42 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_7 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_27 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_18 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_38 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_3 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_30 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_14 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_37 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_6 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_26 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_13 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_25 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_2 As System.Windows.Forms.PictureBox
+    Friend WithEvents frame_1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents KryptonButton2 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonButton1 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonLinkLabel3 As ComponentFactory.Krypton.Toolkit.KryptonLinkLabel
+End Class
