@@ -14,8 +14,10 @@ Public Class VisualizarBMP
 
         ' The template is copied into a new bitmap, so the frames are drawn on the copy and the
         ' resource image stays unchanged. The copy has the template's size, and the grid needs at
-        ' least 384×256 pixels (12 columns and 8 rows of 32), or the outer cells are cut off.
-        Dim bmp_ As Bitmap = New Bitmap(PictureBox1.Image)
+        ' least 384×256 pixels (12 columns and 8 rows of 32), or the outer cells are cut off. The
+        ' template is read from the resources, since PictureBox1 still shows the last sheet when
+        ' the preview opens again.
+        Dim bmp_ As Bitmap = New Bitmap(My.Resources.CharItemMaker_png)
         ' canvas keeps the default source-over compositing, so transparent pixels in a frame let
         ' the template show through instead of erasing it.
         Dim canvas As Graphics = Graphics.FromImage(bmp_)
