@@ -80,15 +80,21 @@ Friend Module Ui
     Sub Answering(body As Action, ParamArray answers() As Action(Of Form))
         Dim pending As New Queue(Of Action(Of Form))(answers)
         Dim current As Form = Nothing
+        Dim ticksOnTop As Integer = 0
         Dim unexpected As Boolean = False
         Messages.Clear()
         Using timer As New System.Windows.Forms.Timer With {.Interval = 50}
             AddHandler timer.Tick,
                 Sub()
                     Dim top As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
-                    If top Is current Then Return
-                    current = top
-                    If top Is Nothing Then Return
+                    If top IsNot current Then
+                        current = top
+                        ticksOnTop = 0
+                    End If
+                    ' A window is answered once, after it has stayed on top for a while: a file
+                    ' dialog is still filling itself in when it first shows.
+                    ticksOnTop += 1
+                    If top Is Nothing OrElse ticksOnTop <> 5 Then Return
                     Dim text As FieldInfo = top.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                     If text IsNot Nothing Then Messages.Add(CStr(text.GetValue(top)))
                     If pending.Count = 0 Then
