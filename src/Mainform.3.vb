@@ -35,19 +35,21 @@ Partial Public Class Mainform
             ' A project must split into at least 97 parts, indices 0 to 96. A shorter file makes
             ' the indexing below throw before the cells are updated.
             While (nv <= 96)
-                ' Entry 77 is never read from the file. Slot 77 keeps whatever it already held,
-                ' and the loop moves straight on to 78.
-                If (nv = 77) Then nv += 1
+                ' Entry 76 belongs to slot 76, which has no cell: it is not read, and the loop
+                ' moves straight on to 77, so every other entry lands in its own slot.
+                If (nv = 76) Then nv += 1
                 ' An entry longer than three characters is taken as an image path. Image.FromFile
                 ' throws if the file is missing or is not an image it can read.
                 If liarConteudo(nv).Length > 3 Then
                     picframes(nv) = Image.FromFile(liarConteudo(nv.ToString))
+                    picpath(nv) = liarConteudo(nv)
                 Else
                     ' An entry of exactly three characters puts the default image back. A shorter
                     ' entry, including an empty one, leaves the slot as it was, either the default
                     ' or an image from an earlier file.
                     If liarConteudo(nv).Length = 3 Then
                         picframes(nv) = My.Resources.png32
+                        picpath(nv) = liarConteudo(nv)
                     End If
                 End If
                 nv += 1

@@ -407,15 +407,9 @@ Partial Public Class Mainform
             ' saving over an existing project would add to its old lines.
             FileIO.FileSystem.WriteAllText(diagSalvarProj.FileName, "", False)
 
-            ' Writes slots 0 to 96 except 77, giving 96 entries that each end in vbCr. The file is
-            ' opened and closed once per entry.
+            ' Writes slots 0 to 96, giving 97 entries that each end in vbCr, so entry i is slot i.
+            ' The file is opened and closed once per entry.
             Do
-                ' Slot 77 is never written. The loader skips the same index, so both loops must
-                ' change together.
-                If i = 77 Then
-                    i = i + 1
-                End If
-
                 ' A slot still holding Nothing throws here, and no Try surrounds the save, so the
                 ' exception leaves the handler.
                 FileIO.FileSystem.WriteAllText(diagSalvarProj.FileName, picpath(i).ToString & vbCr, True)
@@ -439,9 +433,9 @@ Partial Public Class Mainform
                 Dim i As Integer = 0
                 Do
 
-                    ' Same skip as the save loop: slot 77 is not read, so picframes(77) keeps
+                    ' Slot 76 has no cell: its entry is not read, so picframes(76) keeps
                     ' whatever it already held.
-                    If i = 77 Then
+                    If i = 76 Then
                         i = i + 1
                     End If
 
@@ -449,12 +443,14 @@ Partial Public Class Mainform
                     ' or unreadable file throws and ends in the Catch.
                     If split(i).Length > 3 Then
                         picframes(i) = Image.FromFile(split(i.ToString))
+                        picpath(i) = split(i)
 
                     ElseIf split(i).Length = 3 Then
                         ' An entry of exactly 3 characters, like the "REC" marker, loads the
                         ' placeholder. Shorter entries, such as an empty line, leave the slot
                         ' unchanged.
                         picframes(i) = My.Resources.png32
+                        picpath(i) = split(i)
                     End If
 
 
@@ -491,7 +487,7 @@ Partial Public Class Mainform
         If MsgBox("Ao limpar a imagem vais perder todo o trabalho !" & vbCr & _
                   "Continuar com o processo de limpeza?", vbYesNo, "Char Item Maker VX") = MsgBoxResult.Yes Then
 
-            ' Resets all 97 slots, including 77, which save and load both skip.
+            ' Resets all 97 slots, including 76, which has no cell and which load skips.
             For limpar = 0 To 96
                 picframes(limpar) = My.Resources.png32
                 ' "REC" is three characters long, so after a save and reload these slots come back
