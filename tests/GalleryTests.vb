@@ -31,7 +31,7 @@ Public Class GalleryTests
     Sub CancelOrAFileThatIsNotAnImage_LeavesTheSlotAsItWas()
         Run(Sub()
                 Dim form As Mainform = StartMainform()
-                Dim notAnImage As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".png")
+                Dim notAnImage As String = NewPath(".png")
                 File.WriteAllText(notAnImage, "not an image")
                 Dim expected As String = Assert.ThrowsAny(Of Exception)(Function() Image.FromFile(notAnImage)).Message
 

@@ -44,7 +44,7 @@ Public Class PreviewTests
         Run(Sub()
                 Dim form As Mainform = StartMainform()
                 form.picframes(40) = Image.FromFile(ImageFile(Color.Green))
-                Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".png")
+                Dim path As String = NewPath(".png")
 
                 Preview(form, ChooseFile(path, "Cancel"), Press("Voltar"))
                 Assert.False(File.Exists(path))

@@ -3,10 +3,6 @@ Public Class ProjectTests
     ''' <summary>The colours given to slots 77, 78 and 96: frame_78, frame_79 and frame_97.</summary>
     Private ReadOnly Images As New Dictionary(Of Integer, Color) From {{77, Color.Red}, {78, Color.Green}, {96, Color.Blue}}
 
-    Private Function NewPath(extension As String) As String
-        Return IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & extension)
-    End Function
-
     ''' <summary>A project as the save writes it: each slot's image path or "REC", ended by vbCr.</summary>
     Private Function ProjectText(paths As Dictionary(Of Integer, String)) As String
         Return String.Concat(Enumerable.Range(0, 97).Select(Function(slot) If(paths.ContainsKey(slot), paths(slot), "REC") & vbCr))

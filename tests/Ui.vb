@@ -17,6 +17,9 @@ Friend Module Ui
     ''' <summary>The text of each message box answered in the last Answering call, in order.</summary>
     Friend ReadOnly Messages As New List(Of String)
 
+    ''' <summary>The folder that holds the files this run writes; it is removed when the run ends.</summary>
+    Private ReadOnly Folder As String = MakeFolder()
+
     Private Function StartThread() As Thread
         Dim t As New Thread(Sub()
                                 For Each job As Action In Jobs.GetConsumingEnumerable()
@@ -27,6 +30,30 @@ Friend Module Ui
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
         Return t
+    End Function
+
+    Private Function MakeFolder() As String
+        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "CharitemmakerVX.Tests." & Guid.NewGuid().ToString())
+        IO.Directory.CreateDirectory(path)
+        ' Mono's file dialogs open next in the folder kept in its settings, and on a missing
+        ' folder they fall back to a Desktop that may not exist, with a message. The folder they
+        ' opened in before the run is put back once this one is gone.
+        Dim settings As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.MWFConfig")
+        Dim before As Object = settings.GetMethod("GetValue").Invoke(Nothing, {"FileDialog", "LastFolder"})
+        Dim remove As EventHandler =
+            Sub()
+                If Not IO.Directory.Exists(path) Then Return
+                IO.Directory.Delete(path, True)
+                settings.GetMethod("SetValue").Invoke(Nothing, {"FileDialog", "LastFolder", If(before, IO.Path.GetTempPath())})
+            End Sub
+        AddHandler AppDomain.CurrentDomain.DomainUnload, remove
+        AddHandler AppDomain.CurrentDomain.ProcessExit, remove
+        Return path
+    End Function
+
+    ''' <summary>A path for a new file in this run's folder.</summary>
+    Function NewPath(extension As String) As String
+        Return IO.Path.Combine(Folder, Guid.NewGuid().ToString() & extension)
     End Function
 
     Sub Run(body As Action)
@@ -74,14 +101,17 @@ Friend Module Ui
     End Sub
 
     ''' <summary>
-    ''' Runs body; each time a modal window comes on top, it gets the next answer. A window
-    ''' left without an answer is closed, and the test fails.
+    ''' Runs body; each time a modal window comes on top, it gets the next answer, and the same
+    ''' answer again every second while it stays: a window may not be ready for it at first (see
+    ''' Give). A window left without an answer, or still there 30 seconds on, is closed, and the
+    ''' test fails naming it.
     ''' </summary>
     Sub Answering(body As Action, ParamArray answers() As Action(Of Form))
         Dim pending As New Queue(Of Action(Of Form))(answers)
         Dim current As Form = Nothing
+        Dim answer As Action(Of Form) = Nothing
         Dim ticksOnTop As Integer = 0
-        Dim unexpected As Boolean = False
+        Dim failure As String = Nothing
         Messages.Clear()
         Using timer As New System.Windows.Forms.Timer With {.Interval = 50}
             AddHandler timer.Tick,
@@ -89,28 +119,49 @@ Friend Module Ui
                     Dim top As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
                     If top IsNot current Then
                         current = top
+                        answer = Nothing
                         ticksOnTop = 0
                     End If
-                    ' A window is answered once, after it has stayed on top for a while: a file
-                    ' dialog is still filling itself in when it first shows.
                     ticksOnTop += 1
-                    If top Is Nothing OrElse ticksOnTop <> 5 Then Return
-                    Dim text As FieldInfo = top.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                    If text IsNot Nothing Then Messages.Add(CStr(text.GetValue(top)))
-                    If pending.Count = 0 Then
-                        unexpected = True
-                        top.BeginInvoke(New Action(AddressOf top.Close))
-                    Else
-                        Dim answer As Action(Of Form) = pending.Dequeue()
-                        top.BeginInvoke(Sub() answer(top))
+                    If top Is Nothing OrElse ticksOnTop Mod 20 <> 5 Then Return
+                    If ticksOnTop = 5 Then
+                        Dim text As FieldInfo = top.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                        If text IsNot Nothing Then Messages.Add(CStr(text.GetValue(top)))
+                        If pending.Count > 0 Then
+                            answer = pending.Dequeue()
+                        ElseIf failure Is Nothing Then
+                            failure = "a window opened that the test did not expect: """ & top.Text & """"
+                        End If
+                    ElseIf ticksOnTop > 600 AndAlso failure Is Nothing Then
+                        failure = "the window """ & top.Text & """ did not take its answer"
                     End If
+                    Dim given As Action(Of Form) = If(failure Is Nothing, answer, Sub(window) window.Close())
+                    top.BeginInvoke(Sub() Give(top, given))
                 End Sub
             timer.Start()
             body()
             timer.Stop()
         End Using
-        Assert.False(unexpected, "a window opened that the test did not expect")
+        If failure IsNot Nothing Then Assert.Fail(failure)
         Assert.Empty(pending)
+    End Sub
+
+    ''' <summary>
+    ''' Gives a window its answer. While a Mono file dialog draws the pictures of its folder, each
+    ''' picture waits for this thread under a lock that closing the dialog takes too, so an answer
+    ''' given then would hang both; it waits for the next turn unless this thread gets that lock.
+    ''' </summary>
+    Private Sub Give(window As Form, answer As Action(Of Form))
+        Dim hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+        Dim view As Control = Controls(window).FirstOrDefault(Function(c) c.GetType().Name = "MWFFileView")
+        Dim pictures As Object = view?.GetType().GetField("thumbCreator", hidden).GetValue(view)
+        Dim lock As Object = If(pictures?.GetType().GetField("lockobject", hidden).GetValue(pictures), New Object())
+        If Not Monitor.TryEnter(lock) Then Return
+        Try
+            answer(window)
+        Finally
+            Monitor.Exit(lock)
+        End Try
     End Sub
 
     ''' <summary>An answer that presses the button with this caption.</summary>
@@ -135,9 +186,9 @@ Friend Module Ui
         Next
     End Function
 
-    ''' <summary>Writes a 32×32 PNG of one colour to a new temporary file and gives its path.</summary>
+    ''' <summary>Writes a 32×32 PNG of one colour to a new file and gives its path.</summary>
     Function ImageFile(colour As Color) As String
-        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".png")
+        Dim path As String = NewPath(".png")
         Using bmp As New Bitmap(32, 32)
             Using g As Graphics = Graphics.FromImage(bmp)
                 g.Clear(colour)
