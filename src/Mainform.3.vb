@@ -30,7 +30,9 @@ Partial Public Class Mainform
             ' ReadAllText throws if the path cannot be read, and the exception leaves Load without
             ' reaching the remaining arguments.
             Dim conteudo As String = My.Computer.FileSystem.ReadAllText(s)
-            Dim liarConteudo() As String = conteudo.Split(ControlChars.NewLine)
+            ' Entries end in vbCr as the save writes them, or in vbCrLf when the file has Windows
+            ' line endings, so no entry keeps a line feed.
+            Dim liarConteudo() As String = conteudo.Split({ControlChars.NewLine, vbCr}, StringSplitOptions.None)
             Dim nv As Integer = 0
             ' A project must split into at least 97 parts, indices 0 to 96. A shorter file makes
             ' the indexing below throw before the cells are updated.

@@ -426,10 +426,11 @@ Partial Public Class Mainform
             If diagAbiriProj.ShowDialog = Windows.Forms.DialogResult.OK Then
 
 
-                ' Reads the whole file at once. Splitting on vbCr matches the save format, and the
-                ' trailing vbCr leaves an empty last element.
+                ' Reads the whole file at once. Splitting on vbCr matches the save format, vbCrLf
+                ' reads a file with Windows line endings, and the trailing end leaves an empty last
+                ' element.
                 Dim content As String = My.Computer.FileSystem.ReadAllText(diagAbiriProj.FileName)
-                Dim split As String() = content.Split(vbCr)
+                Dim split As String() = content.Split({vbCrLf, vbCr}, StringSplitOptions.None)
                 Dim i As Integer = 0
                 Do
 

@@ -517,6 +517,7 @@ Public Class VisualizarBMP
         ' the form loads.
         canvas.DrawImage(Mainform.picframes(96), destRegion, sourceRegion,
         GraphicsUnit.Pixel)
+        canvas.Dispose()
 
 
         ' Assigning the composed bitmap here makes it the image that Salvar imagem writes. Until

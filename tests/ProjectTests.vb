@@ -54,6 +54,21 @@ Public Class ProjectTests
     End Sub
 
     <Fact>
+    Sub ProjectWithWindowsLineEndings_OpensFromTheCommandLineAndTheButton()
+        Run(Sub()
+                Dim paths As Dictionary(Of Integer, String) = Images.ToDictionary(Function(i) i.Key, Function(i) ImageFile(i.Value))
+                Dim project As String = NewPath(".txt")
+                File.WriteAllText(project, ProjectText(paths).Replace(vbCr, vbCrLf))
+                Dim form As Mainform = StartMainform(project)
+                AssertCellsShowTheImages(form, paths)
+
+                Answering(AddressOf form.KryptonButton3.PerformClick, Press("Yes"))
+                Answering(AddressOf form.btnabrirproj.PerformClick, ChooseFile(project, "Open"))
+                AssertCellsShowTheImages(form, paths)
+            End Sub)
+    End Sub
+
+    <Fact>
     Sub ProjectNamingAMissingImage_ShowsTheErrorAndKeepsRunning()
         Run(Sub()
                 Dim form As Mainform = StartMainform()
