@@ -44,16 +44,6 @@ Public Class ProjectTests
     End Sub
 
     <Fact>
-    Sub ProjectOnTheCommandLine_IsOpenedWhenTheMainWindowLoads()
-        Run(Sub()
-                Dim paths As Dictionary(Of Integer, String) = Images.ToDictionary(Function(i) i.Key, Function(i) ImageFile(i.Value))
-                Dim project As String = NewPath(".txt")
-                File.WriteAllText(project, ProjectText(paths))
-                AssertCellsShowTheImages(StartMainform(project), paths)
-            End Sub)
-    End Sub
-
-    <Fact>
     Sub ProjectWithWindowsLineEndings_OpensFromTheCommandLineAndTheButton()
         Run(Sub()
                 Dim paths As Dictionary(Of Integer, String) = Images.ToDictionary(Function(i) i.Key, Function(i) ImageFile(i.Value))
