@@ -1,6 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class Mainform
-    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
     'La substitution de la méthode Dispose du formulaire permet de nettoyer la liste des composants.
     <System.Diagnostics.DebuggerNonUserCode()> _

@@ -1,5 +1,4 @@
 Partial Public Class Mainform
-    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
     ''' <summary>
     ''' VB array bounds are upper bounds, so each array holds 97 slots, indexed 0 through 96. Both
