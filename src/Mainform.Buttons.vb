@@ -61,7 +61,7 @@ Partial Public Class Mainform
                     ' Entries longer than 3 characters are treated as image file paths. A missing
                     ' or unreadable file throws and ends in the Catch.
                     If split(i).Length > 3 Then
-                        picframes(i) = Image.FromFile(split(i.ToString))
+                        picframes(i) = Image.FromFile(split(i))
                         picpath(i) = split(i)
 
                     ElseIf split(i).Length = 3 Then

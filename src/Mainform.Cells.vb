@@ -1,5 +1,3 @@
-Imports Microsoft.VisualBasic.FileIO
-
 Partial Public Class Mainform
 
     ''' <summary>
@@ -42,7 +40,7 @@ Partial Public Class Mainform
                 ' An entry longer than three characters is taken as an image path. Image.FromFile
                 ' throws if the file is missing or is not an image it can read.
                 If liarConteudo(nv).Length > 3 Then
-                    picframes(nv) = Image.FromFile(liarConteudo(nv.ToString))
+                    picframes(nv) = Image.FromFile(liarConteudo(nv))
                     picpath(nv) = liarConteudo(nv)
                 Else
                     ' An entry of exactly three characters puts the default image back. A shorter

@@ -1,5 +1,3 @@
-Imports System.Drawing
-
 ''' <summary>
 ''' Preview form: it draws the prepared 32×32 frames onto the sheet template in a 12×8 grid, then
 ''' lets the user save the result or go back.
