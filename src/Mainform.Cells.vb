@@ -29,7 +29,7 @@ Partial Public Class Mainform
             Dim conteudo As String = My.Computer.FileSystem.ReadAllText(s)
             ' Entries end in vbCr as the save writes them, or in vbCrLf when the file has Windows
             ' line endings, so no entry keeps a line feed.
-            Dim liarConteudo() As String = conteudo.Split({ControlChars.NewLine, vbCr}, StringSplitOptions.None)
+            Dim linhasConteudo() As String = conteudo.Split({ControlChars.NewLine, vbCr}, StringSplitOptions.None)
             Dim nv As Integer = 0
             ' A project must split into at least 97 parts, indices 0 to 96. A shorter file makes
             ' the indexing below throw before the cells are updated.
@@ -39,16 +39,16 @@ Partial Public Class Mainform
                 If (nv = 76) Then nv += 1
                 ' An entry longer than three characters is taken as an image path. Image.FromFile
                 ' throws if the file is missing or is not an image it can read.
-                If liarConteudo(nv).Length > 3 Then
-                    picframes(nv) = Image.FromFile(liarConteudo(nv))
-                    picpath(nv) = liarConteudo(nv)
+                If linhasConteudo(nv).Length > 3 Then
+                    picframes(nv) = Image.FromFile(linhasConteudo(nv))
+                    picpath(nv) = linhasConteudo(nv)
                 Else
                     ' An entry of exactly three characters puts the default image back. A shorter
                     ' entry, including an empty one, leaves the slot as it was, either the default
                     ' or an image from an earlier file.
-                    If liarConteudo(nv).Length = 3 Then
+                    If linhasConteudo(nv).Length = 3 Then
                         picframes(nv) = My.Resources.png32
-                        picpath(nv) = liarConteudo(nv)
+                        picpath(nv) = linhasConteudo(nv)
                     End If
                 End If
                 nv += 1

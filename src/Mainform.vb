@@ -27,7 +27,7 @@ Partial Public Class Mainform
     Friend WithEvents KryptonPanel As ComponentFactory.Krypton.Toolkit.KryptonPanel
     Friend WithEvents KryptonManager As ComponentFactory.Krypton.Toolkit.KryptonManager
     ''' <summary>
-    ''' The boxes frame_1 to frame_96 are declared in no numeric order. The order of field
+    ''' The boxes frame_1 to frame_97 are declared in no numeric order. The order of field
     ''' declarations has no effect on layout, z-order or event wiring; those come from where each
     ''' control is created and added.
     ''' </summary>

@@ -15,10 +15,10 @@ Public Class VisualizarBMP
         ' least 384×256 pixels (12 columns and 8 rows of 32), or the outer cells are cut off. The
         ' template is read from the resources, since PictureBox1 still shows the last sheet when
         ' the preview opens again.
-        Dim bmp_ As Bitmap = New Bitmap(My.Resources.CharItemMaker_png)
+        Dim bmp As Bitmap = New Bitmap(My.Resources.CharItemMaker_png)
         ' canvas keeps the default source-over compositing, so transparent pixels in a frame let
         ' the template show through instead of erasing it.
-        Dim canvas As Graphics = Graphics.FromImage(bmp_)
+        Dim canvas As Graphics = Graphics.FromImage(bmp)
 
         ' Source and destination are both 32×32 pixels, so each frame is copied 1:1 with no
         ' scaling, and only the top-left 32×32 of a larger frame is used. Each cell lands at x =
@@ -520,7 +520,7 @@ Public Class VisualizarBMP
 
         ' Assigning the composed bitmap here makes it the image that Salvar imagem writes. Until
         ' this line runs, the box still shows the bare template.
-        PictureBox1.Image = bmp_
+        PictureBox1.Image = bmp
 
 
     End Sub
